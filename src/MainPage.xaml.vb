@@ -23,6 +23,9 @@ Partial Public Class MainPage
     End Sub
 
     Private Sub externalPlaylist_SelectionChanged(ByVal sender As Object, ByVal e As SelectionChangedEventArgs)
+        ' A deselection leaves nothing to play, so the player keeps its current item.
+        If Me.externalPlaylist.SelectedItem Is Nothing Then Return
+
         ' Clearing first leaves the player holding only the picked video, so each selection
         ' replaces the previous one instead of appending to it.
         mediaPlayer.Items.Clear()
